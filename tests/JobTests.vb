@@ -42,7 +42,9 @@ Public Class JobTests
                 Assert.IsType(Of MainMenu)(session.Main)
                 Assert.IsType(Of Worker)(worker)
                 Assert.Equal("Your Menu 1.0", worker.Text)
-                Assert.NotNull(worker.Icon)
+                Using blank As New Form
+                    Assert.NotSame(blank.Icon, worker.Icon)
+                End Using
                 Assert.StartsWith("Choose Single or Cascading", Named(Of Label)(worker, "Label5").Text)
                 Assert.Equal(New Size(402, 138), Named(Of PictureBox)(worker, "PictureBox2").Image.Size)
             End Sub)
@@ -100,10 +102,10 @@ Public Class JobTests
             End Sub)
         Assert.Equal({"Tools", "Tools"}, session.Offered)
         Assert.Equal({Created, Created}, session.Messages)
-        Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & Shell & "]", """Icon""=""C:\\Tools\\a.exe""", "",
-            "[" & Shell & "\command]", "@=""C:\\Tools\\a.exe"""}, Lines("Tools.reg"))
-        Assert.Equal({"Windows Registry Editor Version 5.00", "", "[-" & Shell & "]", """Icon""=""C:\\Tools\\a.exe""", "",
-            "[-" & Shell & "\command]", "@=""C:\\Tools\\a.exe"""}, Lines("Tools_undo.reg"))
+        For Each undo In {"", "-"}
+            Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & undo & Shell & "]", """Icon""=""C:\\Tools\\a.exe""", "",
+                "[" & undo & Shell & "\command]", "@=""C:\\Tools\\a.exe"""}, Lines(If(undo = "", "Tools.reg", "Tools_undo.reg")))
+        Next
         Assert.Equal(Lines("Tools.reg"), Lines("Again.reg"))
         Assert.Equal(Lines("Tools_undo.reg"), Lines("Again_undo.reg"))
     End Sub

@@ -29,7 +29,14 @@ Friend Class UserSession
         Dim thread As New Thread(Sub() Start(script))
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
-        Assert.True(thread.Join(60000), "the program did not end")
+        If Not thread.Join(60000) Then
+            ' Ends the program's windows, so that the tests after this one start clean.
+            For Each open In Application.OpenForms.Cast(Of Form)().ToList()
+                open.BeginInvoke(New MethodInvoker(AddressOf open.Dispose))
+            Next
+            thread.Join(10000)
+            Assert.Fail("the program did not end")
+        End If
         If failure IsNot Nothing Then Throw New Exception("the session failed", failure)
         Assert.Empty(answers)
     End Sub
@@ -44,13 +51,16 @@ Friend Class UserSession
                 If Application.OpenForms.Count = 0 Then Return
                 scriptTimer.Stop()
                 Main = Application.OpenForms(0)
+                Dim worker As Form = Nothing
                 Try
                     Assert.Single(Find(Of Button)(Main)).PerformClick()
-                    script(Application.OpenForms(Application.OpenForms.Count - 1))
+                    worker = Application.OpenForms(Application.OpenForms.Count - 1)
+                    script(worker)
                 Catch ex As Exception
                     failure = ex
                 End Try
-                If Not Main.IsDisposed Then Application.OpenForms(Application.OpenForms.Count - 1).Close()
+                ' A script that closed neither window leaves the closing to the user.
+                If Not Main.IsDisposed AndAlso worker IsNot Nothing AndAlso Not worker.IsDisposed Then worker.Close()
             End Sub
         AddHandler dialogTimer.Tick,
             Sub()
