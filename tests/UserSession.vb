@@ -92,6 +92,7 @@ Friend Class UserSession
     Private Sub Reply(dialog As Form, answer As String())
         Dim fileBox = Find(Of ComboBox)(dialog).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
         If fileBox Is Nothing Then
+            ' Mono's message box draws its text, which it keeps in this field.
             Messages.Add(CStr(dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)))
         Else
             Offered.Add(fileBox.Text)
