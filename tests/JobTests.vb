@@ -86,63 +86,42 @@ Public Class JobTests
             End Sub)
     End Sub
 
-    <Fact>
-    Public Sub GeneratingASingleMenuWritesItAndItsUndoTheSameEachTime()
+    ''' <summary>
+    ''' Generates twice with the same fields, saving as Tools.reg, then as Again.reg: both saves offer
+    ''' the menu name, say the files are made and write the same files, and the program field keeps
+    ''' the path as it was typed.
+    ''' </summary>
+    Private Sub GenerateTwice(mode As String, entries As String, field As String, picked As String)
         session.Answer("Save", "Tools.reg")
         session.Answer("OK")
         session.Answer("Save", "Again.reg")
         session.Answer("OK")
         session.Run(
             Sub(worker)
-                Choose(worker, "Single")
-                Fill(worker, "direct_menuname=Tools;direct_exe=C:\Tools\a.exe")
+                Choose(worker, mode)
+                Fill(worker, entries)
                 Press(worker, "Generate REG file")
                 Press(worker, "Generate REG file")
-                Assert.Equal("C:\Tools\a.exe", Named(Of TextBox)(worker, "direct_exe").Text)
+                Assert.Equal(picked, Named(Of TextBox)(worker, field).Text)
             End Sub)
         Assert.Equal({"Tools", "Tools"}, session.Offered)
         Assert.Equal({Created, Created}, session.Messages)
-        For Each undo In {"", "-"}
-            Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & undo & Shell & "]", """Icon""=""C:\\Tools\\a.exe""", "",
-                "[" & undo & Shell & "\command]", "@=""C:\\Tools\\a.exe"""}, Lines(If(undo = "", "Tools.reg", "Tools_undo.reg")))
-        Next
         Assert.Equal(Lines("Tools.reg"), Lines("Again.reg"))
         Assert.Equal(Lines("Tools_undo.reg"), Lines("Again_undo.reg"))
     End Sub
 
-    <Theory>
-    <InlineData("direct_menuname=", "Save")>
-    <InlineData("direct_exe=", "Save")>
-    <InlineData("", "Cancel")>
-    Public Sub AnIncompleteSingleMenuWritesNoFile(change As String, button As String)
-        session.Answer(button, "Tools.reg")
-        session.Answer("OK")
-        session.Run(
-            Sub(worker)
-                Choose(worker, "Single")
-                Fill(worker, "direct_menuname=Tools;direct_exe=C:\a.exe;" & change)
-                Press(worker, "Generate REG file")
-            End Sub)
-        Assert.Equal({"You have not entered required information or the save was cancelled."}, session.Messages)
-        Assert.Empty(Directory.GetFiles(session.Folder))
+    <Fact>
+    Public Sub GeneratingASingleMenuWritesItAndItsUndoTheSameEachTime()
+        GenerateTwice("Single", "direct_menuname=Tools;direct_exe=C:\Tools\a.exe", "direct_exe", "C:\Tools\a.exe")
+        For Each undo In {"", "-"}
+            Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & undo & Shell & "]", """Icon""=""C:\\Tools\\a.exe""", "",
+                "[" & undo & Shell & "\command]", "@=""C:\\Tools\\a.exe"""}, Lines(If(undo = "", "Tools.reg", "Tools_undo.reg")))
+        Next
     End Sub
 
     <Fact>
     Public Sub GeneratingACascadingMenuWritesEachSubCommandTheSameEachTime()
-        session.Answer("Save", "Tools.reg")
-        session.Answer("OK")
-        session.Answer("Save", "Again.reg")
-        session.Answer("OK")
-        session.Run(
-            Sub(worker)
-                Choose(worker, "Cascading")
-                Fill(worker, "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe;submenu3=View;submenu3_exe=C:\v.exe")
-                Press(worker, "Generate REG file")
-                Press(worker, "Generate REG file")
-                Assert.Equal("C:\v.exe", Named(Of TextBox)(worker, "submenu3_exe").Text)
-            End Sub)
-        Assert.Equal({"Tools", "Tools"}, session.Offered)
-        Assert.Equal({Created, Created}, session.Messages)
+        GenerateTwice("Cascading", "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe;submenu3=View;submenu3_exe=C:\v.exe", "submenu3_exe", "C:\v.exe")
         For Each undo In {"", "-"}
             Assert.Equal({"Windows Registry Editor Version 5.00", "", "[" & undo & Shell & "]",
                 """MUIVerb""=""Tools""", """SubCommands""=""Edit;View""", "",
@@ -151,26 +130,32 @@ Public Class JobTests
                 "[" & undo & Store & "View]", "@=""View""", """Icon""=""C:\\v.exe""", "",
                 "[" & undo & Store & "View\command]", "@=""C:\\v.exe""", ""}, Lines(If(undo = "", "Tools.reg", "Tools_undo.reg")))
         Next
-        Assert.Equal(Lines("Tools.reg"), Lines("Again.reg"))
-        Assert.Equal(Lines("Tools_undo.reg"), Lines("Again_undo.reg"))
     End Sub
 
+    ''' <summary>
+    ''' A missing name or program, a sub-command with only one of the two, or a cancelled save: the
+    ''' mode's message, and no file.
+    ''' </summary>
     <Theory>
-    <InlineData("cas_menuname=", "Save")>
-    <InlineData("submenu1_exe=", "Save")>
-    <InlineData("submenu4=Extra", "Save")>
-    <InlineData("submenu6_exe=C:\x.exe", "Save")>
-    <InlineData("", "Cancel")>
-    Public Sub AnIncompleteCascadingMenuWritesNoFile(change As String, button As String)
+    <InlineData("Single", "direct_exe=C:\a.exe", "Save")>
+    <InlineData("Single", "direct_menuname=Tools", "Save")>
+    <InlineData("Single", "direct_menuname=Tools;direct_exe=C:\a.exe", "Cancel")>
+    <InlineData("Cascading", "submenu1=Edit;submenu1_exe=C:\e.exe", "Save")>
+    <InlineData("Cascading", "cas_menuname=Tools;submenu1=Edit", "Save")>
+    <InlineData("Cascading", "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe;submenu4=Extra", "Save")>
+    <InlineData("Cascading", "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe;submenu6_exe=C:\x.exe", "Save")>
+    <InlineData("Cascading", "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe", "Cancel")>
+    Public Sub AnIncompleteMenuWritesNoFile(mode As String, entries As String, button As String)
         session.Answer(button, "Tools.reg")
         session.Answer("OK")
         session.Run(
             Sub(worker)
-                Choose(worker, "Cascading")
-                Fill(worker, "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe;" & change)
+                Choose(worker, mode)
+                Fill(worker, entries)
                 Press(worker, "Generate REG file")
             End Sub)
-        Assert.Equal({"Information above is incomplete or the save was cancelled."}, session.Messages)
+        Assert.Equal({If(mode = "Single", "You have not entered required information or the save was cancelled.",
+            "Information above is incomplete or the save was cancelled.")}, session.Messages)
         Assert.Empty(Directory.GetFiles(session.Folder))
     End Sub
 
