@@ -128,7 +128,13 @@ Public Class Worker
                 ' to it. The undo file is created next, so both files exist before any line is
                 ' written.
                 MyStreamWriter = New StreamWriter(FILENAME_REG)
-                MyStreamWriterRevert = New StreamWriter(FILENAME_REVERT)
+                Try
+                    MyStreamWriterRevert = New StreamWriter(FILENAME_REVERT)
+                Catch
+                    ' An undo file that is in use or read-only must not leave the first file held open.
+                    MyStreamWriter.Close()
+                    Throw
+                End Try
 
                 ' Backslashes are doubled because .reg string values treat "\" as an escape. The
                 ' escaped text goes into a separate variable, so the field keeps the path as picked.
@@ -225,7 +231,13 @@ Public Class Worker
             ' name and a program.
             If count <> 1 Then
                 MyStreamWriter = New StreamWriter(FILENAME_REG)
-                MyStreamWriterRevert = New StreamWriter(FILENAME_REVERT)
+                Try
+                    MyStreamWriterRevert = New StreamWriter(FILENAME_REVERT)
+                Catch
+                    ' An undo file that is in use or read-only must not leave the first file held open.
+                    MyStreamWriter.Close()
+                    Throw
+                End Try
 
                 'This is to translate input into reg file values (excluding quotes)
                 translated_submenu1 = Replace(submenu1_exe.Text, "\", "\\", , -1)

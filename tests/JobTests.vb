@@ -132,6 +132,23 @@ Public Class JobTests
         Next
     End Sub
 
+    ''' <summary>An undo file held by another program stops the save, and the menu file is not left open.</summary>
+    <Theory>
+    <InlineData("Single", "direct_menuname=Tools;direct_exe=C:\a.exe")>
+    <InlineData("Cascading", "cas_menuname=Tools;submenu1=Edit;submenu1_exe=C:\e.exe")>
+    Public Sub AnUndoFileInUseLeavesTheMenuFileFree(mode As String, entries As String)
+        session.Answer("Save", "Tools.reg")
+        session.Run(
+            Sub(worker)
+                Choose(worker, mode)
+                Fill(worker, entries)
+                Using inUse As New FileStream(Path.Combine(session.Folder, "Tools_undo.reg"), FileMode.Create, FileAccess.Write, FileShare.None)
+                    Assert.IsType(Of IOException)(Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Press(worker, "Generate REG file")).InnerException)
+                End Using
+                File.Open(Path.Combine(session.Folder, "Tools.reg"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' A missing name or program, a sub-command with only one of the two, or a cancelled save: the
     ''' mode's message, and no file.
