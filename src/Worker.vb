@@ -63,11 +63,9 @@ Public Class Worker
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        Dim first, second, third, fourth, fifth_entry, sixth_entry, list_of_entries, revert_file As String
-
-        Dim firstline, secondline, thirdline, fourthline, fifthline, sixthline, sevline, eightline, noline, defaults, readsub, macro_1, macro_2, macro_3, macro_4 As String
-        Dim keyline_other_start, keyline_other_end, value_name_start, value_name_end, value_name, command_store_start, command_store_end As String
-        Dim value_name_extra, keyline_other_end_extra, fifthline_extra As String
+        Dim firstline, secondline, thirdline, fourthline, fifthline, sixthline As String
+        Dim value_name As String
+        Dim value_name_extra, fifthline_extra As String
         Dim translated_direct_exe, translated_submenu1, translated_submenu2, translated_submenu3, translated_submenu4, translated_submenu5, translated_submenu6 As String
         Dim count As Integer
         Dim MyStreamWriter As StreamWriter
