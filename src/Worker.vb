@@ -72,10 +72,10 @@ Public Class Worker
         Dim MyStreamWriterRevert As StreamWriter
         Dim FILENAME_REG As String
         Dim FILENAME_REVERT As String
-        Dim revertfile As SaveFileDialog
+        Dim saveDialog As SaveFileDialog
         FILENAME_REG = ""
         FILENAME_REVERT = ""
-        revertfile = New SaveFileDialog
+        saveDialog = New SaveFileDialog
 
         '----ESTABLISH CONSTANTS-----------
         firstline = "Windows Registry Editor Version 5.00"
@@ -98,15 +98,15 @@ Public Class Worker
         ' The cascading name is preferred as the default file name. Switching modes clears every
         ' field, so normally only one of the two names is filled.
         If cas_menuname.Text <> "" Then
-            revertfile.FileName = cas_menuname.Text
+            saveDialog.FileName = cas_menuname.Text
         Else
-            revertfile.FileName = direct_menuname.Text
+            saveDialog.FileName = direct_menuname.Text
         End If
 
-        revertfile.Filter = "REG (*.reg) |*.reg"
+        saveDialog.Filter = "REG (*.reg) |*.reg"
 
-        If revertfile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            FILENAME_REG = revertfile.FileName
+        If saveDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            FILENAME_REG = saveDialog.FileName
             ' The undo file sits beside the chosen file with "_undo" added before the extension.
             ' For example, C:\out\Tools.reg gives C:\out\Tools_undo.reg. This runs only when the
             ' dialog returns OK. On cancel, FILENAME_REG stays empty, and both branches below
