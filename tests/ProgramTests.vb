@@ -2,10 +2,10 @@ Imports System.IO
 Imports WindowsApplication1.Tests.UserSession
 
 ''' <summary>
-''' One test for each job of the program, run through its start, MainMenu and Worker as a user would,
-''' then the rules and error paths those jobs rest on.
+''' One test for each thing the program does, run through its start, MainMenu and Worker as a user would,
+''' then the rules and error paths that these rest on.
 ''' </summary>
-Public Class JobTests
+Public Class ProgramTests
     Private Shared ReadOnly Fields As String() = {"direct_menuname", "direct_exe", "cas_menuname",
         "submenu1", "submenu2", "submenu3", "submenu4", "submenu5", "submenu6",
         "submenu1_exe", "submenu2_exe", "submenu3_exe", "submenu4_exe", "submenu5_exe", "submenu6_exe"}
